@@ -11,6 +11,10 @@ Public Class Form1Tests
         Return Path.Combine(folder, name)
     End Function
 
+    Private Function OpenWidePicture() As Form1
+        Return OpenPicture(DrawPicture(InFolder("wide.png"), 200, 100))
+    End Function
+
     Private Shared Function SizeOf(ByVal file As String) As Size
         Using picture As New Bitmap(file)
             Return picture.Size
@@ -65,7 +69,7 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub ShrinkBy_RecomputesTheNewSize()
-        Using form As Form1 = OpenPicture(DrawPicture(InFolder("wide.png"), 200, 100))
+        Using form As Form1 = OpenWidePicture()
             form.NumericUpDown1.Value = 25
             Assert.Equal("Size: 150 X 75", form.lblResize.Text)
             Assert.Equal({"150", "75"}, {form.txtSizeX.Text, form.txtSizeY.Text})
@@ -75,7 +79,7 @@ Public Class Form1Tests
     <Fact>
     Public Sub SaveFile_WritesThePictureAtTheBoxSizes_ThenReportsIt()
         Dim saved As String = InFolder("small.bmp")
-        Using form As Form1 = OpenPicture(DrawPicture(InFolder("wide.png"), 200, 100))
+        Using form As Form1 = OpenWidePicture()
             form.txtSizeX.Text = "60"
             form.txtSizeY.Text = "45"
             PickFile(form.SaveFileDialog1, saved)
@@ -97,7 +101,7 @@ Public Class Form1Tests
     <InlineData("0")>
     Public Sub SaveFile_RefusesABadSize(ByVal size As String)
         Dim saved As String = InFolder("small.png")
-        Using form As Form1 = OpenPicture(DrawPicture(InFolder("wide.png"), 200, 100))
+        Using form As Form1 = OpenWidePicture()
             form.txtSizeY.Text = size
             Dim box As Form = AnswerModal(Sub() PickFile(form.SaveFileDialog1, saved))
             Assert.Equal("Invalid size in textbox!", MessageOf(box))
@@ -108,7 +112,7 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub SaveFile_WritesAJpgAtTheQualityPercent()
-        Using form As Form1 = OpenPicture(DrawPicture(InFolder("wide.png"), 200, 100))
+        Using form As Form1 = OpenWidePicture()
             form.NumericUpDown2.Value = 25
             PickFile(form.SaveFileDialog1, InFolder("low.jpg"))
             form.NumericUpDown2.Value = 100
@@ -169,24 +173,25 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub SaveFile_OffersTheFilterOfThePicturesExtension()
-        Dim form As Form1 = Nothing
         Dim filters = {({"a.JPG", "jpg files (*.jpg)|*.jpg|All files (*.*)|*.*"}),
                        ({"b.Png", "png files (*.png)|*.png|All files (*.*)|*.*"}),
                        ({"c.bmp", "bmp files (*.bmp)|*.bmp|All files (*.*)|*.*"}),
                        ({"d.gif", "bmp files (*.bmp)|*.bmp|All files (*.*)|*.*"})}
-        For Each nameAndFilter As String() In filters
-            form = OpenPicture(DrawPicture(InFolder(nameAndFilter(0)), 20, 10), form)
-            AnswerModal(Sub() form.btnSaveFile.PerformClick())
-            Assert.Equal(nameAndFilter(1), form.SaveFileDialog1.Filter)
-            Assert.Equal(nameAndFilter(0), Path.GetFileName(form.SaveFileDialog1.FileName))
-        Next
-        form.Dispose()
+        Using form As New Form1()
+            form.Show()
+            For Each nameAndFilter As String() In filters
+                OpenPicture(DrawPicture(InFolder(nameAndFilter(0)), 20, 10), form)
+                AnswerModal(Sub() form.btnSaveFile.PerformClick())
+                Assert.Equal(nameAndFilter(1), form.SaveFileDialog1.Filter)
+                Assert.Equal(nameAndFilter(0), Path.GetFileName(form.SaveFileDialog1.FileName))
+            Next
+        End Using
     End Sub
 
     <Fact>
     Public Sub SaveFile_RoundsADecimalSize()
         Dim saved As String = InFolder("small.png")
-        Using form As Form1 = OpenPicture(DrawPicture(InFolder("wide.png"), 200, 100))
+        Using form As Form1 = OpenWidePicture()
             form.txtSizeX.Text = "12.7"
             PickFile(form.SaveFileDialog1, saved)
         End Using
