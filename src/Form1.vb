@@ -161,9 +161,12 @@ Public Class Form1
         If Val(txtSizeX.Text) > 0 And Val(txtSizeY.Text) > 0 Then
             ' Val reads only a leading number, so non-numeric text gives 0 and fails the check
             ' above. A decimal such as 12.7 becomes 13 through CInt.
+            Dim oldImage As Image = PictureBox2.Image
             PictureBox2.Image = PictureBox1.Image
             ' Create the resized image
             PictureBox2.Image = ResizeImage(PictureBox2.Image, CInt(Val(txtSizeX.Text)), CInt(Val(txtSizeY.Text)))
+            ' Release the resized image of an earlier save, but never the preview's own picture.
+            If oldImage IsNot Nothing AndAlso oldImage IsNot PictureBox1.Image Then oldImage.Dispose()
             ' If you try to save a jpg at a lower quality you need to use special code
             If SaveFileDialog1.FileName.ToUpper.EndsWith(".JPG") Then
                 ' Only a ".JPG" name goes through the quality encoder. Every other name uses the
