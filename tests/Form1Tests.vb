@@ -84,6 +84,9 @@ Public Class Form1Tests
             form.txtSizeY.Text = "45"
             PickFile(form.SaveFileDialog1, saved)
             Assert.Equal(New Size(60, 45), SizeOf(saved))
+            Using picture As New Bitmap(saved)
+                Assert.Equal(ImageFormat.Bmp.Guid, picture.RawFormat.Guid)
+            End Using
 
             Assert.True(form.TimerSave.Enabled)
             Dim box As Form = AnswerModal(Sub() Raise(form.TimerSave, "OnTick", EventArgs.Empty))
