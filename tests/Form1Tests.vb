@@ -83,8 +83,8 @@ Public Class Form1Tests
             form.txtSizeX.Text = "60"
             form.txtSizeY.Text = "45"
             PickFile(form.SaveFileDialog1, saved)
-            Assert.Equal(New Size(60, 45), SizeOf(saved))
             Using picture As New Bitmap(saved)
+                Assert.Equal(New Size(60, 45), picture.Size)
                 Assert.Equal(ImageFormat.Bmp.Guid, picture.RawFormat.Guid)
             End Using
 
