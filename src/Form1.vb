@@ -216,7 +216,7 @@ Public Class Form1
         myEncoderParameters = New EncoderParameters(1)
 
         'Save the bitmap as a JPG file
-        myEncoderParameter = New EncoderParameter(myEncoder, CLng(Convert.ToInt32(NumericUpDown2.Value)))
+        myEncoderParameter = New EncoderParameter(myEncoder, CLng(NumericUpDown2.Value))
         ' Quality is passed as a Long from NumericUpDown2, which allows 25 to 100.
         myEncoderParameters.Param(0) = myEncoderParameter
         myBitmap.Save(SaveFileDialog1.FileName, myImageCodecInfo, myEncoderParameters)
