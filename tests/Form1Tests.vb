@@ -28,7 +28,7 @@ Public Class Form1Tests
         End Using
     End Function
 
-    ' The jobs
+    ' What a user does
 
     <Fact>
     Public Sub Start_RunsForm1AsTheMainFormWithItsIcon()
@@ -150,7 +150,7 @@ Public Class Form1Tests
         Assert.True(form.IsDisposed)
     End Sub
 
-    ' The rules that the jobs rest on
+    ' The rules behind it
 
     <Theory>
     <InlineData(300, 200, 343, 257)>
