@@ -176,8 +176,9 @@ Public Class Form1
                 ' The resized image has no file format of its own, so the format is that of the
                 ' encoder that lists the name's extension. A name that none lists is saved as PNG.
                 Dim myFormat As ImageFormat = ImageFormat.Png
+                Dim strExtension As String = "*" & IO.Path.GetExtension(SaveFileDialog1.FileName).ToUpper
                 For Each myCodec As ImageCodecInfo In ImageCodecInfo.GetImageEncoders()
-                    If Array.IndexOf(myCodec.FilenameExtension.Split(";"c), "*" & IO.Path.GetExtension(SaveFileDialog1.FileName).ToUpper) >= 0 Then myFormat = New ImageFormat(myCodec.FormatID)
+                    If Array.IndexOf(myCodec.FilenameExtension.Split(";"c), strExtension) >= 0 Then myFormat = New ImageFormat(myCodec.FormatID)
                 Next
                 Me.PictureBox2.Image.Save(SaveFileDialog1.FileName, myFormat)
             End If
